@@ -34,19 +34,19 @@ Partial Public Class Form1
     Friend WithEvents NumericUpDown4 As System.Windows.Forms.NumericUpDown
     Friend WithEvents ReadSerialNumberToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
-    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
         Save()
     End Sub
 
-    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
         SaveAs()
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Close()
     End Sub
 
-    Private Sub ScanSerialPortsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ScanSerialPortsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScanSerialPortsToolStripMenuItem.Click
         ScanSerialPorts()
     End Sub
 
@@ -285,7 +285,7 @@ Partial Public Class Form1
 
     End Function
 
-    Private Sub ReadSerialNumberToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReadSerialNumberToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadSerialNumberToolStripMenuItem.Click
 
         Dim SerialNumber As String
 
@@ -298,7 +298,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ReadAllParametersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReadAllParametersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadAllParametersToolStripMenuItem.Click
 
         Timer1.Enabled = False
         If GetParameters() Then
@@ -313,7 +313,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub WriteAllParametersToolStripMenuItem_Click(ByVal sender As System.Object, _
-                                             ByVal e As System.EventArgs)
+                                             ByVal e As System.EventArgs) Handles WriteAllParametersToolStripMenuItem.Click
 
         Timer1.Enabled = False
         If SetParameters() Then
@@ -323,7 +323,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub NumericUpDown4_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumericUpDown4_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown4.ValueChanged
 
         ' This keeps NumericUpDown7 at least 10 below NumericUpDown4. For example, setting 4 to 50
         ' while 7 is 45 makes 7 equal 40. The resulting ValueChanged on 7 finds the rule already
@@ -336,7 +336,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub NumericUpDown5_ValueChanged(ByVal sender As System.Object, _
-                                            ByVal e As System.EventArgs)
+                                            ByVal e As System.EventArgs) Handles NumericUpDown5.ValueChanged
 
         ' The required gap between 5 and 6 is NumericUpDown7.Maximum / 1000. For example, a
         ' Maximum of 200 gives a gap of 0.2.
@@ -348,7 +348,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub NumericUpDown6_ValueChanged(ByVal sender As System.Object, _
-                                            ByVal e As System.EventArgs)
+                                            ByVal e As System.EventArgs) Handles NumericUpDown6.ValueChanged
 
         If NumericUpDown5.Value < (NumericUpDown6.Value + (NumericUpDown7.Maximum / 1000)) Then
             NumericUpDown5.Value = NumericUpDown6.Value + (NumericUpDown7.Maximum / 1000)
@@ -357,7 +357,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub NumericUpDown7_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumericUpDown7_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown7.ValueChanged
 
         ' This is the mirror of the NumericUpDown4 rule, so whichever control the user edits, the
         ' other one moves.
@@ -404,7 +404,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, _
-                                         ByVal e As System.EventArgs)
+                                         ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
 
         Label23.Enabled = CheckBox2.Checked
         NumericUpDown1.Enabled = CheckBox2.Checked

@@ -620,7 +620,7 @@ Partial Public Class Form1
     End Function
 
     ' Update GUI elements on UI Timer
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         ' Disable the timer
         Timer1.Enabled = False
@@ -630,13 +630,13 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         ' ReadSerialNumberToolStripMenuItem.Enabled is set together with the timer in
         ' SetUIEnables, so it stands for a connection with compatible firmware.
         Timer1.Enabled = (TabControl1.SelectedIndex = 2) And ReadSerialNumberToolStripMenuItem.Enabled
     End Sub
 
-    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
         Dim Parameters As New BatteryBalancerParameters()
         Dim i As Integer
 
@@ -748,7 +748,7 @@ Partial Public Class Form1
 
         Try
             Dim file As New System.IO.StreamWriter(FileName)
-            Dim xmlWriter = XmlWriter.Create(file, xmlSettings)
+            Dim xmlWriter As XmlWriter = XmlWriter.Create(file, xmlSettings)
             writer.Serialize(xmlWriter, Parameters)
             file.Close()
 
