@@ -1,0 +1,113 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+Imports WindowsApplication1
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Drives Form1 as a user would: the form shown as the program shows it, the stand-in balancer
+' from stubs/ on a pseudo-terminal, and modal windows answered from a timer inside their loop.
+Module Harness
+
+    Public ReadOnly Root As String = FindRoot()
+    Public Const Port As String = "/dev/ttyUSB7"
+
+    Private Function FindRoot() As String
+        Dim dir = AppDomain.CurrentDomain.BaseDirectory
+        Do Until Directory.Exists(Path.Combine(dir, "stubs"))
+            dir = Path.GetDirectoryName(dir.TrimEnd("/"c))
+        Loop
+        Return dir
+    End Function
+
+    ' Starts the stand-in balancer on Port with the given options.
+    Function StartBalancer(ParamArray options As String()) As Process
+        Dim info As New ProcessStartInfo("bash", Path.Combine(Root, "stubs/balancer.sh") & " " & String.Join(" ", options))
+        info.UseShellExecute = False
+        info.EnvironmentVariables("BALANCER_PORT") = Port
+        Dim balancer = Process.Start(info)
+        WaitFor(Function() File.Exists(Port))
+        Return balancer
+    End Function
+
+    Sub StopBalancer(balancer As Process)
+        Process.Start("kill", "-TERM " & balancer.Id).WaitForExit()
+        balancer.WaitForExit()
+        WaitFor(Function() Not File.Exists(Port))
+    End Sub
+
+    ' Form1's default instance, shown as My.MyApplication shows it.
+    Function ShowForm() As Form1
+        Dim form = WindowsApplication1.My.MyProject.Forms.Form1
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ' Closes the form, answering No to a question about unsaved changes.
+    Sub CloseForm(form As Form1)
+        Answer(Sub() form.Close(), DialogResult.No)
+        WindowsApplication1.My.MyProject.Forms.Form1 = Nothing
+    End Sub
+
+    Function PortItem(form As Form1) As ToolStripMenuItem
+        Return CType(form.ConnectionToolStripMenuItem.DropDownItems(Port), ToolStripMenuItem)
+    End Function
+
+    Sub Pump(milliseconds As Integer)
+        Dim until = Now.AddMilliseconds(milliseconds)
+        Do While Now < until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+    End Sub
+
+    Sub WaitFor(condition As Func(Of Boolean))
+        Dim until = Now.AddSeconds(20)
+        Do Until condition()
+            If Now > until Then Throw New TimeoutException()
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ' Runs action and answers each modal window that opens meanwhile with the next answer: a
+    ' DialogResult for a message box, a file path for a file dialog. Returns what each showed:
+    ' "caption: text" for a message box, the title for a file dialog.
+    Function Answer(action As Action, ParamArray answers As Object()) As List(Of String)
+        Dim shown As New List(Of String)
+        Dim answered As New HashSet(Of Form)
+        Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not answered.Contains(f)).ToList()
+                    answered.Add(dialog)
+                    Dim reply = If(shown.Count < answers.Length, answers(shown.Count), DialogResult.Cancel)
+                    Dim text = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    If text IsNot Nothing Then
+                        shown.Add(dialog.Text & ": " & CStr(text.GetValue(dialog)))
+                        dialog.DialogResult = CType(reply, DialogResult)
+                    Else
+                        shown.Add(dialog.Text)
+                        If TypeOf reply Is String Then
+                            Dim name = dialog.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                            name.Text = CStr(reply)
+                            CType(dialog.AcceptButton, Button).PerformClick()
+                        Else
+                            dialog.DialogResult = DialogResult.Cancel
+                        End If
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            action()
+            Pump(100)
+        Finally
+            timer.Dispose()
+        End Try
+        Return shown
+    End Function
+
+End Module
