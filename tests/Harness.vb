@@ -37,6 +37,18 @@ Module Harness
         WaitFor(Function() Not File.Exists(Port))
     End Sub
 
+    ' Sends a request to the stand-in on Port, as the program would, and returns count reply bytes.
+    Function Exchange(count As Integer, ParamArray request As Byte()) As Byte()
+        Using line As New IO.Ports.SerialPort(Port)
+            line.Open()
+            line.Write(request, 0, request.Length)
+            Dim reply(count - 1) As Byte
+            WaitFor(Function() line.BytesToRead >= count)
+            If count > 0 Then line.Read(reply, 0, count)
+            Return reply
+        End Using
+    End Function
+
     ' Form1's default instance, shown as My.MyApplication shows it.
     Function ShowForm() As Form1
         Dim form = WindowsApplication1.My.MyProject.Forms.Form1
@@ -53,6 +65,11 @@ Module Harness
 
     Function PortItem(form As Form1) As ToolStripMenuItem
         Return CType(form.ConnectionToolStripMenuItem.DropDownItems(Port), ToolStripMenuItem)
+    End Function
+
+    ' Clicks the stand-in's port in the Connection menu; returns the messages shown.
+    Function ClickPort(form As Form1) As List(Of String)
+        Return Answer(Sub() PortItem(form).PerformClick())
     End Function
 
     Sub Pump(milliseconds As Integer)
