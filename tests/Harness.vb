@@ -59,7 +59,7 @@ Module Harness
 
     ' Closes the form, answering No to a question about unsaved changes.
     Sub CloseForm(form As Form1)
-        Answer(Sub() form.Close(), DialogResult.No)
+        If Not form.IsDisposed Then Answer(Sub() form.Close(), DialogResult.No)
         WindowsApplication1.My.MyProject.Forms.Form1 = Nothing
     End Sub
 
