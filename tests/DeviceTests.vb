@@ -111,21 +111,24 @@ Public Class DeviceTests
     Public Sub UpdateFirmwareSendsTheHexFileByXmodem()
         Dim image = Path.GetTempFileName()
         Dim data = Firmware("Telvedor Engineering 6S Battery Balancer v3.08")
+        Dim file = HexFile(data)
         Dim balancer = StartBalancer("--image", image)
         Dim form = ShowForm()
         Try
             ClickPort(form)
-            Dim shown = Answer(Sub() form.UpdateFirmwareToolStripMenuItem.PerformClick(), HexFile(data), DialogResult.Yes)
+            Dim shown = Answer(Sub() form.UpdateFirmwareToolStripMenuItem.PerformClick(), file, DialogResult.Yes)
             Assert.Equal("Open hex file", shown(0))
             Assert.StartsWith("Firmware Update: This file contains the following description:" & vbCrLf & vbCrLf & "Telvedor Engineering 6S Battery Balancer v3.08", shown(1))
             Assert.Equal("Firmware updated.", form.ToolStripStatusLabel1.Text)
-            Dim received = File.ReadAllBytes(image)
+            Dim received = IO.File.ReadAllBytes(image)
             Assert.Equal(256, received.Length)
             Assert.Equal(data, received.Take(data.Length))
             Assert.All(received.Skip(data.Length), Sub(b) Assert.Equal(0, b))
         Finally
             CloseForm(form)
             StopBalancer(balancer)
+            IO.File.Delete(file)
+            IO.File.Delete(image)
         End Try
     End Sub
 
@@ -134,11 +137,11 @@ Public Class DeviceTests
     <InlineData(True, "Telvedor Engineering 4S Charger v1.00", "File Error: This file contains the following description:" & vbCrLf & vbCrLf & "Telvedor Engineering 4S Charger v1.00" & vbCrLf & "Wrong hex file for this device.")>
     Public Sub UpdateFirmwareRejectsACorruptOrForeignHexFile(checksumsGood As Boolean, description As String, message As String)
         Dim image = Path.GetTempFileName()
+        Dim file = HexFile(Firmware(description))
         Dim balancer = StartBalancer("--image", image)
         Dim form = ShowForm()
         Try
             ClickPort(form)
-            Dim file = HexFile(Firmware(description))
             If Not checksumsGood Then IO.File.WriteAllText(file, IO.File.ReadAllText(file).Replace(":10040000", ":10040001"))
             Dim shown = Answer(Sub() form.UpdateFirmwareToolStripMenuItem.PerformClick(), file, DialogResult.OK)
             Assert.Equal({"Open hex file", message}, shown)
@@ -147,6 +150,8 @@ Public Class DeviceTests
         Finally
             CloseForm(form)
             StopBalancer(balancer)
+            IO.File.Delete(file)
+            IO.File.Delete(image)
         End Try
     End Sub
 

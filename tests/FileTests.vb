@@ -39,6 +39,7 @@ Public Class FileTests
             Assert.True(form.IsDisposed)
         Finally
             CloseForm(form)
+            IO.File.Delete(file)
         End Try
     End Sub
 
@@ -71,6 +72,7 @@ Public Class FileTests
             Assert.Empty(Answer(Sub() form.Close()))
         Finally
             CloseForm(form)
+            IO.File.Delete(file)
         End Try
     End Sub
 
@@ -95,6 +97,7 @@ Public Class FileTests
             Assert.Equal(If(loads, 24D, 14D), form.NumericUpDown2.Value)
         Finally
             CloseForm(form)
+            IO.File.Delete(file)
         End Try
     End Sub
 
@@ -114,6 +117,7 @@ Public Class FileTests
             Assert.Equal(If(reply = DialogResult.Yes, 50D, 45D), Saved(file).PMUIntegration.TemperatureLimits(1).Value)
         Finally
             CloseForm(form)
+            IO.File.Delete(file)
         End Try
     End Sub
 
