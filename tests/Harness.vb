@@ -12,6 +12,15 @@ Module Harness
 
     Public ReadOnly Root As String = FindRoot()
     Public Const Port As String = "/dev/ttyUSB7"
+    ' Files the tests write; each run starts it empty.
+    Public ReadOnly Scratch As String = NewScratch()
+
+    Private Function NewScratch() As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "balancer-tests")
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        Return dir
+    End Function
 
     Private Function FindRoot() As String
         Dim dir = AppDomain.CurrentDomain.BaseDirectory
@@ -22,8 +31,8 @@ Module Harness
     End Function
 
     ' Starts the stand-in balancer on Port with the given options.
-    Function StartBalancer(ParamArray options As String()) As Process
-        Dim info As New ProcessStartInfo("bash", Path.Combine(Root, "stubs/balancer.sh") & " " & String.Join(" ", options))
+    Function StartBalancer(options As String) As Process
+        Dim info As New ProcessStartInfo("bash", Path.Combine(Root, "stubs/balancer.sh") & " " & options)
         info.UseShellExecute = False
         info.EnvironmentVariables("BALANCER_PORT") = Port
         Dim balancer = Process.Start(info)
@@ -61,6 +70,26 @@ Module Harness
     Sub CloseForm(form As Form1)
         If Not form.IsDisposed Then Answer(Sub() form.Close(), DialogResult.No)
         WindowsApplication1.My.MyProject.Forms.Form1 = Nothing
+    End Sub
+
+    ' Runs test on the form shown, then closes it.
+    Sub WithForm(test As Action(Of Form1))
+        Dim form = ShowForm()
+        Try
+            test(form)
+        Finally
+            CloseForm(form)
+        End Try
+    End Sub
+
+    ' Runs test on the form shown with the stand-in balancer started with options, then stops both.
+    Sub WithBalancer(options As String, test As Action(Of Form1))
+        Dim balancer = StartBalancer(options)
+        Try
+            WithForm(test)
+        Finally
+            StopBalancer(balancer)
+        End Try
     End Sub
 
     Function PortItem(form As Form1) As ToolStripMenuItem

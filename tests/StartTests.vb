@@ -4,7 +4,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub ProgramOpensMainWindowWithItsTabsPicturesStatusAndScannedPorts()
-        Dim balancer = StartBalancer()
+        Dim balancer = StartBalancer("")
         Dim seen As String = Nothing
         Dim timer As New Windows.Forms.Timer With {.Interval = 500}
         AddHandler timer.Tick,
