@@ -248,6 +248,10 @@ Partial Public Class Form1
 
                             ' Warn the user that the firmware couldn't be verified and needs to be reprogrammed.
                             MessageBox.Show("Device firmware could not be verified." & vbNewLine & vbNewLine & "Please update the firmware.", "Firmware Verification Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        Else
+                            ' Invalid response or a stalled reply.  Disconnect.
+                            CloseSerialPort("Not connected.")
+                            Exit Sub
                         End If
 
                     ' Byte 2 is the major version and byte 1 the two-digit minor, so bytes 3 and 7
@@ -650,9 +654,9 @@ Partial Public Class Form1
             Dim reader As New XmlSerializer(Parameters.GetType)
 
             Try
-                Dim file As New System.IO.StreamReader(OpenFileDialog1.FileName)
-                Parameters = CType(reader.Deserialize(file), BatteryBalancerParameters)
-                file.Close()
+                Using file As New System.IO.StreamReader(OpenFileDialog1.FileName)
+                    Parameters = CType(reader.Deserialize(file), BatteryBalancerParameters)
+                End Using
 
             Catch ex As InvalidOperationException
                 MessageBox.Show("Invalid file format.", "Error reading XML file", MessageBoxButtons.OK, MessageBoxIcon.Error)
