@@ -73,7 +73,7 @@ Partial Public Class Form1
         Block(0) = &H1                                              ' SOH - start of 128 byte block
         Block(1) = 0                                                ' block number
         ' Addresses below 1024 are never sent. The final block is filled from whatever Data holds
-        ' past LastAddress, and in UpdateFirmware unwritten addresses hold 0.
+        ' past LastAddress, and in UpdateFirmware unwritten addresses hold &HFF.
         N = 1024                                                    ' start of data to transmit in block - last block needs padding with &HFF up to next 128 byte boundary
         Do
             ' The value is the block start divided by 128, plus 1. For LastAddress = &H1234 the
@@ -160,8 +160,8 @@ Partial Public Class Form1
 
     Private Sub UpdateFirmware(sender As System.Object, e As System.EventArgs) Handles UpdateFirmwareToolStripMenuItem.Click
 
-        ' This covers the full 16-bit address space. Addresses not written by the file stay 0.
-        Dim Data(&HFFFF) As Byte
+        ' This covers the full 16-bit address space. Addresses not written by the file stay &HFF, as in erased flash.
+        Dim Data() As Byte = Enumerable.Repeat(CByte(&HFF), &H10000).ToArray()
         Dim HexFileString As String
         Dim AddressROMhigh As Integer
         Dim Line As String

@@ -110,7 +110,7 @@ Public Class DeviceTests
         Dim received = IO.File.ReadAllBytes(Image)
         Assert.Equal(256, received.Length)
         Assert.Equal(data, received.Take(data.Count))
-        Assert.All(received.Skip(data.Count), Sub(b) Assert.Equal(0, b))
+        Assert.All(received.Skip(data.Count), Sub(b) Assert.Equal(&HFF, b))
     End Sub
 
     <Theory>
