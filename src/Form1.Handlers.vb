@@ -68,9 +68,9 @@ Partial Public Class Form1
                                 "Communications Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
             End If
-        Loop While SerialPort1.BytesToRead <= 0 OrElse SerialPort1.ReadByte <> &H43      ' "C" - bootloader waiting for Xmodem download
+        Loop While SerialPort1.BytesToRead <= 0 OrElse SerialPort1.ReadByte <> Xmodem.C      ' "C" - bootloader waiting for Xmodem download
 
-        Block(0) = &H1                                              ' SOH - start of 128 byte block
+        Block(0) = Xmodem.SOH                                       ' SOH - start of 128 byte block
         Block(1) = 0                                                ' block number
         ' Addresses below 1024 are never sent. The final block is filled from whatever Data holds
         ' past LastAddress, and in UpdateFirmware unwritten addresses hold &HFF.
@@ -129,11 +129,11 @@ Partial Public Class Form1
                         Return False
                     End If
                 Loop While SerialPort1.BytesToRead <= 0
-            Loop Until SerialPort1.ReadByte = &H6                   ' &H6 = ACK
+            Loop Until SerialPort1.ReadByte = Xmodem.ACK
         Loop While N <= LastAddress                                 ' last block written is ROMhigh
 
         ' Block(0) is reused, and only its single byte is sent. EOT gets at most 2 attempts.
-        Block(0) = &H4                                              ' &H4 = EOT - end of file
+        Block(0) = Xmodem.EOT                                       ' EOT - end of file
         Tries = 0
         Do
             Tries += 1
@@ -152,7 +152,7 @@ Partial Public Class Form1
                     Return False
                 End If
             Loop While SerialPort1.BytesToRead <= 0
-        Loop Until SerialPort1.ReadByte() = &H6                     ' &H6 = ACK
+        Loop Until SerialPort1.ReadByte() = Xmodem.ACK
 
         Return True
 
@@ -251,7 +251,7 @@ Partial Public Class Form1
                 Timer1.Enabled = False
                 Try
                     ' After this command XmodemSend waits up to 1500 ms for the bootloader's "C".
-                    Dim Command() As Byte = {&HFE, &H7, 0}          ' enter bootloader
+                    Dim Command() As Byte = {ConfigCmd.StartByte, ConfigCmd.Reset, 0}          ' enter bootloader
                     SerialPort1.Write(Command, 0, Command.Length)
                     If XmodemSend(Data, AddressROMhigh) Then
                         SetUIEnables(True)
@@ -274,7 +274,7 @@ Partial Public Class Form1
         Dim SerialNumber As String
         Dim B As Integer
 
-        Data = ReadBytes(13, New Byte() {&HFE, &H6, 0})          ' 13 bytes = 12 bytes of serial number + 1 byte checksum
+        Data = ReadBytes(13, ConfigCmd.StartByte, ConfigCmd.Get_Serial_Number, 0)          ' 13 bytes = start byte + 12 bytes of serial number
         SerialNumber = ""
         ' Element 0 is skipped. Each remaining byte becomes two hex digits, for example &H5 gives
         ' "05". If no bytes come back, the result is an empty string.

@@ -118,7 +118,7 @@ Partial Public Class Form1
                     ' 0xFE is also the first byte of every request and marks the start of a reply.
                     ' Any other byte is overwritten by the next byte read, so only the last stray
                     ' byte is kept.
-                    If RxData(0) = &HFE Then
+                    If RxData(0) = ConfigCmd.StartByte Then
                         Exit Do
                     End If
                 End If
@@ -239,7 +239,7 @@ Partial Public Class Form1
                 SerialPort1.Open()
 
                 ' Check if the device has been programmed with the Battery Balancer firmware
-                RxData = ReadBytes(3, &HFE, 5, 0)   ' Read firmware version number
+                RxData = ReadBytes(3, ConfigCmd.StartByte, ConfigCmd.Get_Firmware_Version, 0)   ' Read firmware version number
 
                 Select Case RxData.Length
                     Case 1
@@ -320,7 +320,7 @@ Partial Public Class Form1
         Dim radio As Byte
 
         ' Read all parameters
-        RxData = ReadBytes(30, &HFE, &H1, 0)
+        RxData = ReadBytes(30, ConfigCmd.StartByte, ConfigCmd.Set_Get_Parameters, 0)
 
         ' Only a complete reply is used. A short one returns before any control changes.
         If RxData.Length < 30 Then
@@ -447,7 +447,7 @@ Partial Public Class Form1
         ' The packet is 0xFE, command 1 and a count of 29, then 29 data bytes whose positions
         ' match reply indexes 1 to 29 in GetParameters. Two-byte values go low byte first. Every
         ' argument is narrowed to Byte, so each must fit in 0 to 255.
-        Return WriteBytes(&HFE, 1, 29,
+        Return WriteBytes(ConfigCmd.StartByte, ConfigCmd.Set_Get_Parameters, 29,
                           cell, mask, radio, &HFF,
                           threshold0 And &HFF, threshold0 >> 8,
                           threshold1 And &HFF, threshold1 >> 8,
@@ -517,7 +517,7 @@ Partial Public Class Form1
         Dim MaxVoltage As Integer = 0
         Dim TotalVoltage As Integer = 0
         Dim Mask As Byte = 1
-        Dim Response As Byte() = ReadBytes(5, &HFE, 3, 0)
+        Dim Response As Byte() = ReadBytes(5, ConfigCmd.StartByte, ConfigCmd.Get_GPIO_Registers, 0)
 
         ' Check if valid data was returned
         If Response.Length < 5 Then
@@ -545,14 +545,14 @@ Partial Public Class Form1
         WarningColour(Response(4) And 1, Label50)
         WarningColour(Response(4) And 4, Label70)
 
-        Response = ReadBytes(2, &HFE, 4, 0)
+        Response = ReadBytes(2, ConfigCmd.StartByte, ConfigCmd.Get_Cell_Count, 0)
         If Response.Length < 2 Then
             Return False
         End If
         ' Only the first six cells are shown even if this count is higher.
         Dim BatteryCount As Integer = Response(1)
 
-        Response = ReadBytes(19, &HFE, 2, 0)
+        Response = ReadBytes(19, ConfigCmd.StartByte, ConfigCmd.Get_Measured_Values, 0)
         If Response.Length < 19 Then
             Return False
         End If
