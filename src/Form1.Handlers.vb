@@ -166,7 +166,6 @@ Partial Public Class Form1
         Dim AddressROMhigh As Integer
         Dim Line As String
         Dim Length As Byte
-        Dim Type As Byte
         Dim B As Integer
         Dim HexSum As Integer
         Dim FirmwareDescriptionStart As Integer

@@ -439,10 +439,10 @@ Partial Public Class Form1
         ' becomes 246 (0xF6), and 25 becomes 281, which masks to 25.
         Dim templim0 As Integer = CInt(NumericUpDown12.Value) + 256
         Dim templim1 As Integer = CInt(NumericUpDown13.Value) + 256
-        Dim visind2 As Integer = NumericUpDown3.Value * 1000
+        Dim visind0 As Integer = NumericUpDown3.Value * 1000
         Dim sleepallow As Byte = If(CheckBox3.Checked, 1, 0)
-        Dim streamallow As Byte = If(CheckBox1.Checked, 1, 0)
-        Dim canaddrsrc As Byte = If(CheckBox2.Checked, &HFF, 0)
+        Dim canenabled As Byte = If(CheckBox1.Checked, 1, 0)
+        Dim streamallow As Byte = If(CheckBox2.Checked, &HFF, 0)
 
         ' The packet is 0xFE, command 1 and a count of 29, then 29 data bytes whose positions
         ' match reply indexes 1 to 29 in GetParameters. Two-byte values go low byte first. Every
@@ -451,12 +451,12 @@ Partial Public Class Form1
                           cell, mask, radio, &HFF,
                           threshold0 And &HFF, threshold0 >> 8,
                           threshold1 And &HFF, threshold1 >> 8,
-                          sleepallow, CByte(NumericUpDown11.Value * 10),
+                          sleepallow, NumericUpDown11.Value * 10,
                           voltlimit0 And &HFF, voltlimit0 >> 8,
                           voltlimit1 And &HFF, voltlimit1 >> 8,
                           NumericUpDown7.Value,
+                          canenabled,
                           streamallow,
-                          canaddrsrc,
                           NumericUpDown1.Value * 10,
                           candevaddr And &HFF, candevaddr >> 8,
                           (1 << ComboBox2.SelectedIndex) - 1,
@@ -464,7 +464,7 @@ Partial Public Class Form1
                           pmuintaddr And &HFF, pmuintaddr >> 8,
                           templim0 And &HFF,
                           templim1 And &HFF,
-                          visind2 And &HFF, visind2 >> 8,
+                          visind0 And &HFF, visind0 >> 8,
                           NumericUpDown4.Value)
     End Function
 
@@ -496,10 +496,10 @@ Partial Public Class Form1
         WarningColour(False, Label70)
 
         i = 1
-        For Each objForm As GroupBox In Panel2.Controls.OfType(Of GroupBox)()
+        For Each objGroupBox As GroupBox In Panel2.Controls.OfType(Of GroupBox)()
             ' Each of the first six GroupBoxes must contain a TrackBar, otherwise FirstOrDefault
             ' returns Nothing and this line throws.
-            objForm.Controls.OfType(Of TrackBar).FirstOrDefault.BackColor = SystemColors.Control
+            objGroupBox.Controls.OfType(Of TrackBar).FirstOrDefault.BackColor = SystemColors.Control
             i += 1
             If i > 6 Then
                 Exit For
@@ -540,7 +540,7 @@ Partial Public Class Form1
         ' Get thresholds for overcharge and overdischarge.
         ' Thresholds for continuity warnings are stored in EEPROM and don't change,
         ' so they don't need to be read repeatedly.
-        Dim HealthFlags As Integer = Response(3)
+        Dim BalancingFlags As Integer = Response(3)
         ' Bit 0 of byte 4 flags the minimum-voltage label and bit 2 the maximum-voltage label.
         WarningColour(Response(4) And 1, Label50)
         WarningColour(Response(4) And 4, Label70)
@@ -550,7 +550,7 @@ Partial Public Class Form1
             Return False
         End If
         ' Only the first six cells are shown even if this count is higher.
-        Dim BatteryCount As Integer = Response(1)
+        Dim CellCount As Integer = Response(1)
 
         Response = ReadBytes(19, ConfigCmd.StartByte, ConfigCmd.Get_Measured_Values, 0)
         If Response.Length < 19 Then
@@ -562,26 +562,26 @@ Partial Public Class Form1
         Dim i As Integer = 1
 
         ' Update the individual cell voltages.
-        For Each objForm As GroupBox In Panel2.Controls.OfType(Of GroupBox)()
-            If i > BatteryCount Then
+        For Each objGroupBox As GroupBox In Panel2.Controls.OfType(Of GroupBox)()
+            If i > CellCount Then
                 ' Disable and clear the trackbar for disconnected or non-existent cells.
-                objForm.Enabled = False
-                objForm.Controls.OfType(Of TrackBar).FirstOrDefault.BackColor = SystemColors.Control
+                objGroupBox.Enabled = False
+                objGroupBox.Controls.OfType(Of TrackBar).FirstOrDefault.BackColor = SystemColors.Control
             Else
                 ' Enable and update the trackbar for active cells.
-                objForm.Enabled = True
-                ' Mask advances only for active cells, so HealthFlags bit n belongs to the
+                objGroupBox.Enabled = True
+                ' Mask advances only for active cells, so BalancingFlags bit n belongs to the
                 ' (n+1)-th active cell.
-                If HealthFlags And Mask Then
-                    objForm.Controls.OfType(Of TrackBar).FirstOrDefault.BackColor = SystemColors.ControlDark
+                If BalancingFlags And Mask Then
+                    objGroupBox.Controls.OfType(Of TrackBar).FirstOrDefault.BackColor = SystemColors.ControlDark
                 Else
-                    objForm.Controls.OfType(Of TrackBar).FirstOrDefault.BackColor = SystemColors.Control
+                    objGroupBox.Controls.OfType(Of TrackBar).FirstOrDefault.BackColor = SystemColors.Control
                 End If
                 ' Cell i uses bytes 2i (high) and 2i-1 (low). Cell 3, for example, reads bytes 6
                 ' and 5.
                 Dim value As Integer = 256 * Response(2 * i) + Response(2 * i - 1)
-                objForm.Text = (value / 1000).ToString("0.000V")
-                RangeCheckTrackBar(value, objForm.Controls.OfType(Of TrackBar).FirstOrDefault)
+                objGroupBox.Text = (value / 1000).ToString("0.000V")
+                RangeCheckTrackBar(value, objGroupBox.Controls.OfType(Of TrackBar).FirstOrDefault)
                 TotalVoltage += value
                 MinVoltage = Math.Min(MinVoltage, value)
                 MaxVoltage = Math.Max(MaxVoltage, value)
