@@ -81,7 +81,7 @@ Partial Public Class Form1
     End Structure
 
     Public Structure Group5 'Cell Voltage Limits GroupBox
-        Dim VoltageLimits() As Numeric  'index0=Minimum Cell Voltage, index1=Maximum Cell Voltage, index2=Voltage Tolerance
+        Dim VoltageLimits() As Numeric  'index0=Maximum Cell Voltage, index1=Minimum Cell Voltage, index2=Voltage Tolerance
         Sub New(p1 As Decimal,
                 p2 As Decimal,
                 p3 As Decimal)

@@ -311,7 +311,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Reads the 30-byte parameter block and fills the controls. Reply index n holds the n-th data
+    ''' Reads the 29-byte parameter block and fills the controls. Reply index n holds the n-th data
     ''' byte written by SetParameters.
     ''' </summary>
     Private Function GetParameters() As Boolean
@@ -371,10 +371,10 @@ Partial Public Class Form1
 
         ' Assign the combobox ComboBox2 index based on the CAN bit rate.
         Select Case RxData(21) And &H3F
-            Case 0 : ComboBox2.SelectedIndex = 0    ' 100k
-            Case 1 : ComboBox2.SelectedIndex = 1    ' 125k
-            Case 3 : ComboBox2.SelectedIndex = 2    ' 250k
-            Case 7 : ComboBox2.SelectedIndex = 3    ' 500k
+            Case 0 : ComboBox2.SelectedIndex = 0    ' 1 Mb/S
+            Case 1 : ComboBox2.SelectedIndex = 1    ' 500 kb/S
+            Case 3 : ComboBox2.SelectedIndex = 2    ' 250 kb/S
+            Case 7 : ComboBox2.SelectedIndex = 3    ' 125 kb/S
             ' Returning False here leaves the controls above already updated.
             Case Else : Return False
         End Select
