@@ -56,7 +56,7 @@ Partial Public Class Form1
         Dim N As Integer
         Dim CRC As Integer
         Dim B As Integer
-        Dim BCC As Byte
+        Dim Bit As Byte
         Dim Tries As Integer
         Dim Block(132) As Byte                                      ' SOH, block number,complement,128 bytes of data,CRC x 2 = 133 bytes
 
@@ -87,7 +87,7 @@ Partial Public Class Form1
                 ' This is CRC-16 with polynomial &H1021 and initial value 0, taken over the 128
                 ' data bytes only.
                 CRC = CRC Xor (CInt(Block(B)) << 8)                 ' calculate CRC
-                For BCC = 0 To 7
+                For Bit = 0 To 7
                     If CRC And &H8000 Then
                         CRC = (CRC << 1) Xor &H1021
                         CRC = CRC And &HFFFF
